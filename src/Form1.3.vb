@@ -423,6 +423,7 @@ Partial Public Class Form1
         Me.Controls.Add(Me.Pan_Options)
         Me.Controls.Add(Me.Panel_Items)
         Me.Controls.Add(Me.PictureBox1)
+        Me.ClientSize = New System.Drawing.Size(240, 272)
         Me.Menu = Me.MainMenu1
         Me.Text = "Treasure Roller"
     End Sub
