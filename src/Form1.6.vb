@@ -26,7 +26,7 @@ Partial Public Class Form1
 
         'HERE ARE THE ROLLS
 
-        ScrollType = Rnd() * 100 + 1 'MAGIC SCROLL FIRST
+        ScrollType = CInt(Int(Rnd() * 100)) + 1 'MAGIC SCROLL FIRST
 
         ' Both percentiles are drawn before the tier is checked, and the spell level roll comes
         ' after them. Reordering these lines changes which results a given random sequence
@@ -116,7 +116,7 @@ Partial Public Class Form1
                 Lst_Booty.Items.Add("Arcane Scroll of:")
                 DoScrollsArcane(strclass, SpellLevel, CasterLevel)
 
-            Case 80 To 100
+            Case 71 To 100
                 Lst_Booty.Items.Add("Divine Scroll of:")
                 DoScrollsDivine(strclass, SpellLevel, CasterLevel)
         End Select
