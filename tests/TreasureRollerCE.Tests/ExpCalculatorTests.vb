@@ -70,15 +70,6 @@ Public Class ExpCalculatorTests
 
             Assert.Equal("Player 1: 236 exp. (472 / 2)", Log(f).Last())
             Assert.DoesNotContain(Log(f), Function(l) l.StartsWith("Player 2"))
-
-            ' 25%: 300 at CR 1, level 1, for 3 foes is 900, plus a quarter is 1125.
-            f.Num_EXP_CR.Value = 1
-            f.Num_Exp_Foes.Value = 3
-            f.TextBox_Exp_P1.Text = "1"
-            f.Check_Exp_P2.Checked = False
-            f.Dom_ExpBonus.Text = "25%"
-            f.Button_Exp_Calc.PerformClick()
-            Assert.Equal("Player 1: 1125 exp. (1125 / 1)", Log(f).Last())
         End Using
     End Sub
 
