@@ -606,6 +606,7 @@ Partial Public Class Form1
                 End Select
         End Select
 
+        ' Above 20th level, extra major items are added to the 20th-level roll.
         Select Case Num_TClass.Value
             Case 21
                 intMajor += 1

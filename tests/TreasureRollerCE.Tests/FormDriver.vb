@@ -10,19 +10,17 @@ Friend Module FormDriver
         Return f
     End Function
 
-    ' Runs action; a timer closes the message box it shows and the box's text is returned
-    ' (Nothing when no box was shown).
+    ' Runs action; until it returns, a timer closes the message box it shows (again on each tick,
+    ' in case the box was not yet ready to close), and the box's text is returned (Nothing when
+    ' no box was shown).
     Function CloseMessageBox(ByVal owner As Form, ByVal action As Action) As String
         Dim shown As String = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If box IsNot owner Then
-                        timer.Stop()
-                        shown = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                        box.Close()
-                    End If
+                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(o) o IsNot owner).ToList()
+                    shown = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                    box.Close()
                 Next
             End Sub
         timer.Start()
