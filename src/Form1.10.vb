@@ -12,11 +12,10 @@ Partial Public Class Form1
             ' The single-pass loop lets the roll-again cases push i back and gain extra passes.
             ' Each pass adds at most one entry.
             For i = 1 To 1
-                ' CInt rounds Rnd() * 100 + 1, so the roll runs from 1 to 101, and 1 and 101 each
-                ' come up half as often as the other values. For example, Rnd() = 0.004 gives 1.4,
-                ' which is 1, and 0.996 gives 100.6, which is 101. A 101 matches no Case, so that
-                ' pass adds nothing.
-                Select Case CInt(Rnd() * 100 + 1)
+                ' Int drops the fraction of Rnd() * 100 + 1, so the roll runs from 1 to 100, each
+                ' value equally likely. For example, Rnd() = 0.004 gives 1.4, which is 1, and 0.996
+                ' gives 100.6, which is 100.
+                Select Case CInt(Int(Rnd() * 100 + 1))
                     Case 1 To 12                           'Special Ability (Bane)
                         DoSpecialAbilityRangedBane()
                     Case 13 To 25
@@ -46,7 +45,7 @@ Partial Public Class Form1
         End If
         If strclass = "Medium" Then
             For i = 1 To 1
-                Select Case CInt(Rnd() * 100 + 1)
+                Select Case CInt(Int(Rnd() * 100 + 1))
                     Case 1 To 8                           'Special Ability (Bane)
                         DoSpecialAbilityRangedBane()
                     Case 9 To 16
@@ -88,7 +87,7 @@ Partial Public Class Form1
         End If
         If strclass = "Major" Then
             For i = 1 To 1
-                Select Case CInt(Rnd() * 100 + 1)
+                Select Case CInt(Int(Rnd() * 100 + 1))
                     Case 1 To 4                           'Special Ability (Bane)
                         DoSpecialAbilityRangedBane()
                     Case 5 To 8
@@ -132,12 +131,12 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Adds one Bane entry to Lst_Booty from a d100 chart. The roll runs from 1 to 101 as in
-    ''' DoSpecialAbilityRanged, and 101 adds nothing. Its ranges and labels match
+    ''' Adds one Bane entry to Lst_Booty from a d100 chart. The roll runs from 1 to 100 as in
+    ''' DoSpecialAbilityRanged. Its ranges and labels match
     ''' DoSpecialAbilityRangedBane entry for entry.
     ''' </summary>
     Private Sub DoSpecialAbilityMeleeBane()    'This should simulate the chart rolls
-        Select Case CInt(Rnd() * 100 + 1)
+        Select Case CInt(Int(Rnd() * 100 + 1))
             Case 1 To 5
                 Lst_Booty.Items.Add("Bane (Aberrations)")
             Case 6 To 9
@@ -208,7 +207,7 @@ Partial Public Class Form1
     ''' separate, so an edit to one leaves the other unchanged.
     ''' </summary>
     Private Sub DoSpecialAbilityRangedBane()
-        Select Case CInt(Rnd() * 100 + 1)
+        Select Case CInt(Int(Rnd() * 100 + 1))
             Case 1 To 5
                 Lst_Booty.Items.Add("Bane (Aberrations)")
             Case 6 To 9
@@ -280,11 +279,11 @@ Partial Public Class Form1
     ''' For example, 2 gives "Longbow +2".
     ''' </summary>
     Private Sub DoCommonRangedWeapon(ByVal strclass, ByVal intbonus)
-        Select Case CInt(Rnd() * 100 + 1)
+        Select Case CInt(Int(Rnd() * 100 + 1))
             Case 1 To 10
                 ' A second roll picks the ammunition type, and the (50) in the label is the number
-                ' of pieces. As with the first roll, a 101 adds nothing.
-                Select Case CInt(Rnd() * 100 + 1)
+                ' of pieces.
+                Select Case CInt(Int(Rnd() * 100 + 1))
                     Case 1 To 50
                         Lst_Booty.Items.Add("Arrows +" & intbonus & " (50)")
                     Case 51 To 80
@@ -337,10 +336,10 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Adds one melee weapon entry to Lst_Booty. The bonus sits in parentheses, as in "Dagger
-    ''' (+1)", unlike the ranged labels. A roll of 101 matches no Case and adds nothing.
+    ''' (+1)", unlike the ranged labels.
     ''' </summary>
     Private Sub DoCommonMeleeWeapon(ByVal strclass, ByVal intbonus)
-        Select Case CInt(Rnd() * 100 + 1)
+        Select Case CInt(Int(Rnd() * 100 + 1))
             Case 1 To 4
                 Lst_Booty.Items.Add("Dagger (+" & intbonus & ")")
             Case 5 To 14

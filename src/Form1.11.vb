@@ -6,11 +6,11 @@ Partial Public Class Form1
     ''' (+bonus)"; for example, a bonus of 2 gives "Battleaxe (+2)".
     ''' </summary>
     Private Sub DoUncommonMeleeWeapon(ByVal strclass, ByVal intbonus)
-        ' Rnd returns a value in [0, 1), so the roll runs from 1 up to just under 101 before CInt
-        ' rounds it to a whole number. Each Case owns the roll values it lists, so a weapon's
-        ' weight is the count of its values. Heavy Flail (five values) comes up about two and a
-        ' half times as often as Club (two).
-        Select Case CInt(Rnd() * 100 + 1)
+        ' Rnd returns a value in [0, 1), so the roll runs from 1 up to just under 101 before Int
+        ' drops the fraction to give a whole number from 1 to 100. Each Case owns the roll values
+        ' it lists, so a weapon's weight is the count of its values. Heavy Flail (five values)
+        ' comes up about two and a half times as often as Club (two).
+        Select Case CInt(Int(Rnd() * 100 + 1))
 
             ' When editing, keep every value in only one Case. Select Case stops at the first
             ' match, so a value listed twice never reaches the later weapon.

@@ -8,11 +8,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DoScrollsArcane(ByVal strclass As String, ByVal intNumber As Integer, ByVal intLevel As Integer)
         ' Rnd() gives a Single from 0 up to but not including 1, so the sum is a Single from 1 up
-        ' to 101. Storing it in an Integer converts it implicitly, which Option Strict On would
-        ' reject. The conversion rounds to the nearest whole number and does not truncate: Rnd() =
-        ' 0.4237 gives 43.37 and a roll of 43, while 0.4260 gives 43.60 and a roll of 44. Each
-        ' call takes the next value from the shared Rnd sequence.
-        Dim intDice As Integer = (Rnd() * 100) + 1
+        ' to just under 101, and Int drops the fraction to give a whole number from 1 to 100.
+        ' Storing it in an Integer converts it implicitly, which Option Strict On would reject.
+        ' Rnd() = 0.4237 gives 43.37 and 0.4260 gives 43.60, both a roll of 43. Each call takes
+        ' the next value from the shared Rnd sequence.
+        Dim intDice As Integer = Int((Rnd() * 100) + 1)
 
         ' The roll is made once before the level is chosen. Every level then reads the same
         ' intDice, and only one inner table runs per call.

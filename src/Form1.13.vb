@@ -9,11 +9,11 @@ Partial Public Class Form1
     Private Sub DoScrollsDivine(ByVal strclass As String, ByVal intNumber As Integer, ByVal intLevel As Integer)
 
         'Sorted by level, then name.
-        Dim intRnd100 As Integer = CInt(Rnd() * 100 + 1)
+        Dim intRnd100 As Integer = CInt(Int(Rnd() * 100 + 1))
         ' The roll is drawn once, before the level is looked at, and only the table for intLevel
-        ' reads it, so each call adds at most one name. CInt rounds to the nearest whole number
-        ' instead of truncating. For example, Rnd() of 0.064 gives 7.4, which becomes 7, while
-        ' 0.066 gives 7.6, which becomes 8. Every table below is written for the values 1 to 100.
+        ' reads it, so each call adds at most one name. Int drops the fraction, so the roll runs
+        ' from 1 to 100. For example, Rnd() of 0.064 gives 7.4 and 0.066 gives 7.6, which both
+        ' become 7. Every table below is written for the values 1 to 100.
         ' A roll outside that range matches no Case, and the call adds nothing.
         Select Case intLevel
             ' Each Case of intLevel owns a complete table of its own. Changing one level's bands

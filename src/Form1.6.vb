@@ -30,9 +30,9 @@ Partial Public Class Form1
 
         ' Both percentiles are drawn before the tier is checked, and the spell level roll comes
         ' after them. Reordering these lines changes which results a given random sequence
-        ' produces. Assigning a Single to an Integer rounds to nearest rather than truncating:
-        ' Rnd() of 0.424 gives 43.4, stored as 43.
-        strCasterLevel = Rnd() * 100 + 1 'CASTER LEVEL
+        ' produces. Assigning a Single to an Integer rounds to nearest rather than truncating, so
+        ' Int first drops the fraction: Rnd() of 0.424 gives 43.4, stored as 43.
+        strCasterLevel = Int(Rnd() * 100 + 1) 'CASTER LEVEL
 
         'RIGHT THEN, NOW WE COMPILE STRING TO ADD TO ITEM IN LISTBOX
         'BASED UPON CHART DEPENDING ON STRING CLASS GIVEN
@@ -144,9 +144,9 @@ Partial Public Class Form1
         ' are off.
         If Check_Wands.Checked = False Then Exit Sub 'DONT WANT MAGIC WANDS
 
-        ' One roll picks the spell directly from the tier table. It rounds as in DoScrolls: Rnd()
+        ' One roll picks the spell directly from the tier table. It is a d% as in DoScrolls: Rnd()
         ' of 0.374 gives 38.4, stored as 38.
-        WandType = Rnd() * 100 + 1 'IDENTIFY WANDS AS THEY ARE SO SIMILIAR
+        WandType = Int(Rnd() * 100 + 1) 'IDENTIFY WANDS AS THEY ARE SO SIMILIAR
 
         ' This row is added before any tier check. An unrecognised tier therefore still yields
         ' "Wand of " and the separator, with no spell row between them.

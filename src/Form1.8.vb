@@ -20,7 +20,7 @@ Partial Public Class Form1
             If strclass = "Minor" Then  '1d100 roll
                 ' Minor and Major use Select Case, so only the first matching case is taken.
                 ' Medium uses separate If tests instead.
-                introll = CInt(Rnd() * 100 + 1)
+                introll = CInt(Int(Rnd() * 100 + 1))
                 Select Case introll
 
                     Case 1 To 25
@@ -76,7 +76,7 @@ Partial Public Class Form1
                 ' one roll would add two entries, and together they must cover 1 to 99 with no
                 ' gaps, or a roll would add nothing. The bonus table in doBonusArmourRollsMedium
                 ' repeats these ranges, so change both together.
-                introll = CInt(Rnd() * 100 + 1)
+                introll = CInt(Int(Rnd() * 100 + 1))
                 If introll >= 1 And introll <= 5 Then  ' 5% chance
                     lst_booty.Items.Add("Glammered Armour:")
                 End If
@@ -171,7 +171,7 @@ Partial Public Class Form1
                 ' Ranges are ascending and each case is only tried after all earlier ones fail.
                 ' Moving a boundary here also needs the matching If in doBonusArmourRollsMajor
                 ' changed to keep the two tables alike.
-                introll = CInt(Rnd() * 100 + 1)
+                introll = CInt(Int(Rnd() * 100 + 1))
                 Select Case introll
                     Case 1 To 3
                         lst_booty.Items.Add("Glammered Armour:")
@@ -301,7 +301,7 @@ Partial Public Class Form1
         For ctr = 1 To 1 Step -1 'just to disable errors for now
             ' The Minor and Medium branches both read this roll. The Major branch overwrites it
             ' with a fresh roll, so the value drawn here goes unused for Major.
-            introll = CInt(Rnd() * 100 + 1)
+            introll = CInt(Int(Rnd() * 100 + 1))
             '***** Minor special abilities *****
             If strclass = "Minor" Then  '1d100 roll
                 ' There is no lower bound here because this is the first range of the table. Every
@@ -427,7 +427,7 @@ Partial Public Class Form1
             If strclass = "Major" Then     '1d100 roll
                 ' Only the Major branch draws its own roll. The one from the top of the pass is
                 ' discarded.
-                introll = CInt(Rnd() * 100 + 1)
+                introll = CInt(Int(Rnd() * 100 + 1))
                 If introll >= 1 And introll <= 5 Then '5% chance
                     lst_booty.Items.Add("Arrow Catching Shield:")
                 End If
@@ -584,7 +584,7 @@ Partial Public Class Form1
         ' The For end value is fixed at entry. Only changes to ctr inside the body lengthen the
         ' loop.
         For ctr = 1 To intTimes
-            introll = CInt(Rnd() * 100 + 1)
+            introll = CInt(Int(Rnd() * 100 + 1))
             If introll >= 1 And introll <= 25 Then  '25% chance
                 lst_booty.Items.Add("Glammered,")
 
@@ -658,7 +658,7 @@ Partial Public Class Form1
         For ctr = 1 To intTimes
 
 
-            introll = CInt(Rnd() * 100 + 1)
+            introll = CInt(Int(Rnd() * 100 + 1))
             If introll >= 1 And introll <= 5 Then  ' 5% chance
                 lst_booty.Items.Add("Glammered,")
 
@@ -775,7 +775,7 @@ Partial Public Class Form1
         ctr = 1
 
         For ctr = 1 To intTimes
-            introll = CInt(Rnd() * 100 + 1)
+            introll = CInt(Int(Rnd() * 100 + 1))
 
             If introll >= 1 And introll <= 3 Then '3% chance
                 lst_booty.Items.Add("Glammered,")
@@ -962,7 +962,7 @@ Partial Public Class Form1
         ctr = 1
 
         For ctr = 1 To intTimes
-            introll = CInt(Rnd() * 100 + 1)
+            introll = CInt(Int(Rnd() * 100 + 1))
             If introll >= 1 And introll <= 20 Then  '20% chance
                 lst_booty.Items.Add("Arrow Catching,")
 
@@ -1017,7 +1017,7 @@ Partial Public Class Form1
 
         For ctr = 1 To intTimes
 
-            introll = CInt(Rnd() * 100 + 1)
+            introll = CInt(Int(Rnd() * 100 + 1))
             If introll >= 1 And introll <= 10 Then  '10% chance
                 lst_booty.Items.Add("Arrow Catching,")
 

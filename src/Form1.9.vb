@@ -17,7 +17,7 @@ Partial Public Class Form1
         For intLop1 = 1 To intTimes
             ' Rnd gives a value from 0 up to but not including 1, scaled here to a percentile
             ' roll. Every table in this file rolls with this same expression.
-            intRolled = CInt(Rnd() * 100 + 1)
+            intRolled = CInt(Int(Rnd() * 100 + 1))
 
             ' The ranges below do not overlap and cover the roll in order, so each roll adds at
             ' most one entry. If a range is changed and two ranges overlap, one roll would add two
@@ -161,7 +161,7 @@ Partial Public Class Form1
         Dim intClass As Integer
 
         ' One roll is shared by all three grade tables. Only the table matching strclass reads it.
-        intRolled = CInt(Rnd() * 100 + 1)
+        intRolled = CInt(Int(Rnd() * 100 + 1))
 
         ' strclass must be exactly "Minor", "Medium" or "Major". Any other string matches none of
         ' the three blocks, and nothing is added.
@@ -347,7 +347,7 @@ Partial Public Class Form1
         If strclass = "Minor" Then
             ' The loop runs once unless the roll-again case lowers intLop.
             For intLop = 1 To 1
-                intRolled = CInt(Rnd() * 100 + 1)
+                intRolled = CInt(Int(Rnd() * 100 + 1))
 
                 Select Case intRolled
                     Case 1 To 10
@@ -389,7 +389,7 @@ Partial Public Class Form1
 
         If strclass = "Medium" Then
             For intLop = 1 To 1
-                intRolled = CInt(Rnd() * 100 + 1)
+                intRolled = CInt(Int(Rnd() * 100 + 1))
 
                 Select Case intRolled
                     Case 1 To 6
@@ -448,7 +448,7 @@ Partial Public Class Form1
 
         If strclass = "Major" Then
             For intLop = 1 To 1
-                intRolled = CInt(Rnd() * 100 + 1)
+                intRolled = CInt(Int(Rnd() * 100 + 1))
 
                 Select Case intRolled
                     Case 1 To 3

@@ -9,10 +9,9 @@ Partial Public Class Form1
         ' shifts which random values every later roll receives.
         If Me.Check_Rods.Checked = False Then Exit Sub
         Dim introds As Integer
-        ' Option Strict Off lets the Single from Rnd go into an Integer by rounding to the nearest
-        ' whole number, not by truncating. For example, 0.4567 * 100 + 1 = 46.67 rounds to 47. The
-        ' roll spans 1 to 101, and 1 comes up half as often as the values above it.
-        introds = Rnd() * 100 + 1
+        ' Int drops the fraction, so the roll is a whole number from 1 to 100, each equally likely.
+        ' For example, 0.4567 * 100 + 1 = 46.67 gives 46.
+        introds = Int(Rnd() * 100 + 1)
         ' The "Rod of " header is a separate list item, so the rod name appears on the next line
         ' of the list, not joined to it.
         Me.Lst_Booty.Items.Add("Rod of ")
@@ -137,8 +136,8 @@ Partial Public Class Form1
         If Me.Check_Staff.Checked = False Then Exit Sub
         Me.Lst_Booty.Items.Add("Staff of")
         Dim intstaff As Integer
-        ' Same rounding as the rod roll: the value runs 1 to 101.
-        intstaff = Rnd() * 100 + 1
+        ' Same d% as the rod roll: the value runs 1 to 100.
+        intstaff = Int(Rnd() * 100 + 1)
         If strclass = "Minor" Then
         End If
         If strclass = "Medium" Then
@@ -229,7 +228,7 @@ Partial Public Class Form1
         ' Picks the base shield for an enhanced shield and appends the bonus to its name. Unlike
         ' rods and staffs, this adds no header or separator.
         Dim intrshield As Integer
-        intrshield = Rnd() * 100 + 1
+        intrshield = Int(Rnd() * 100 + 1)
         ' These bounds are inclusive and do not overlap, so at most one of the independent If
         ' blocks adds an item. Heavy Steel covers 31-95, which is 65 of the 100 values.
         If intrshield >= 1 And intrshield <= 10 Then
@@ -257,9 +256,8 @@ Partial Public Class Form1
         ' Picks the base armour for an enhanced armour. Like DoRShield, it adds one line with the
         ' bonus and no separator.
         Dim intrarmour As Integer
-        intrarmour = Rnd() * 100 + 1
-        ' Single-value rows such as 1, 2 and 43 to 60 each cover one number. Padded, at 1, is half
-        ' as likely as the others because of the rounding.
+        intrarmour = Int(Rnd() * 100 + 1)
+        ' Single-value rows such as 1, 2 and 43 to 60 each cover one number.
         If intrarmour = 1 Then
             Me.Lst_Booty.Items.Add("Padded Armour +" & intbonus)
         End If
@@ -303,7 +301,7 @@ Partial Public Class Form1
         ' One roll serves all three tier tables. Each tier's If bands cover 1 to 100 without
         ' overlap, so one matching tier adds one item.
         Dim intsshield As Integer
-        intsshield = Rnd() * 100 + 1
+        intsshield = Int(Rnd() * 100 + 1)
         If strclass = "Minor" Then
             If intsshield >= 1 And intsshield <= 30 Then
                 Me.Lst_Booty.Items.Add("Darkwood Buckler")
@@ -364,7 +362,7 @@ Partial Public Class Form1
         Dim intsarmour As Integer
         ' Same pattern as DoSShield: one roll, then inclusive bands per tier, with at most one
         ' line added.
-        intsarmour = Rnd() * 100 + 1
+        intsarmour = Int(Rnd() * 100 + 1)
         If strclass = "Minor" Then
             If intsarmour >= 1 And intsarmour <= 50 Then
                 Me.Lst_Booty.Items.Add("Mithral Shirt")
@@ -431,9 +429,8 @@ Partial Public Class Form1
         ' Decides whether the enhanced item is a shield or an armour, then lists its special
         ' ability before its base item. intbonus is passed through unchanged to both calls.
         Dim intspecial As Integer
-        intspecial = Rnd() * 100 + 1
-        ' Because of the rounding, 1-50 carries 49.5 of the 100 units of probability and 51-100
-        ' carries 50, so shields come up slightly less often.
+        intspecial = Int(Rnd() * 100 + 1)
+        ' 1-50 and 51-100 carry 50 values each, so shields and armours come up equally often.
         If intspecial >= 1 And intspecial <= 50 Then
             ' The ability is called before the base item, so anything it lists appears above the
             ' shield line.
