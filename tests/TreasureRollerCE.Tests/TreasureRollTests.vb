@@ -163,13 +163,19 @@ Public Class TreasureRollTests
     End Sub
 
     <Fact>
-    Public Sub EveryScrollHasItsArcaneOrDivineHeader()
+    Public Sub EveryScrollHasItsHeaderAndEveryRodAndStaffItsName()
         Using f = OpenForm()
             SetOptions(f, False, False, "Scrolls")
             Dim blocks = RollMany(f, 24, "3x", 40).SelectMany(Function(l) SplitBlocks(l)).ToList()
             Assert.True(blocks.Count >= 40, blocks.Count & " scrolls")
             Assert.All(blocks, Sub(b) Assert.Contains(b(0), {"Arcane Scroll of:", "Divine Scroll of:"}))
             Assert.Contains(blocks, Function(b) b(0) = "Divine Scroll of:")
+
+            ' A d% roll of 101 matched no row and left a bare header, about once in 200 headers.
+            SetOptions(f, False, False, "Rods", "Staff")
+            blocks = RollMany(f, 24, "3x", 200).SelectMany(Function(l) SplitBlocks(l)).ToList()
+            Assert.True(blocks.Count >= 1000, blocks.Count & " rods and staffs")
+            Assert.All(blocks, Sub(b) Assert.True({"Rod of ", "Staff of"}.Contains(b(0)) And b.Count >= 2, String.Join("|", b)))
         End Using
     End Sub
 
