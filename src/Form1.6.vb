@@ -293,14 +293,14 @@ Partial Public Class Form1
                     Lst_Booty.Items.Add("Summon monster II") 'http://db3.d20srd.org/srd/spells/summonMonsterII.htm
                 Case 58, 59
                     Lst_Booty.Items.Add("Web") '(web),
-                Case 62
+                Case 60, 61, 62
                     Lst_Booty.Items.Add("Magic missile (7th)") 'http://db3.d20srd.org/srd/spells/magicMissile.htm
                 Case 63, 64
                     Lst_Booty.Items.Add("Magic missile (9th)") 'http://db3.d20srd.org/srd/spells/magicMissile.htm
                 Case 65, 66, 67 '(can give +4),
                     Lst_Booty.Items.Add("Call lightning (5th)") 'http://db3.d20srd.org/srd/spells/callLightning.htm
                 Case 68
-                    Lst_Booty.Items.Add(", heightened (3rd-level spell)") 'pg 29
+                    Lst_Booty.Items.Add("Charm person, heightened (3rd-level spell)") 'pg 29
                 Case 69, 70
                     Lst_Booty.Items.Add("Contagion") 'http://db3.d20srd.org/srd/spells/contagion.htm
                 Case 71, 72, 73, 74
@@ -322,11 +322,11 @@ Partial Public Class Form1
                 Case 95, 96, 97 '(can give +4)
                     Lst_Booty.Items.Add("Summon monster III ") 'http://db3.d20srd.org/srd/spells/summonMonsterIII.htm
                 Case 98
-                    Lst_Booty.Items.Add("(6th)")
+                    Lst_Booty.Items.Add("Fireball (6th)")
                 Case 99
-                    Lst_Booty.Items.Add("bolt (6th) ")
+                    Lst_Booty.Items.Add("Lightning bolt (6th) ")
                 Case 100 'searing)
-                    Lst_Booty.Items.Add("light (6th) ")
+                    Lst_Booty.Items.Add("Searing light (6th) ")
 
             End Select
 
@@ -369,7 +369,7 @@ Partial Public Class Form1
                     Lst_Booty.Items.Add("Suggestion") 'http://db3.d20srd.org/srd/spells/suggestion.htm
                 Case 28, 29 '(can give +4),
                     Lst_Booty.Items.Add("Summon monster III ") 'http://db3.d20srd.org/srd/spells/summonMonsterIII.htm
-                Case 31
+                Case 30, 31
                     Lst_Booty.Items.Add("Fireball (6th)") 'http://db3.d20srd.org/srd/spells/fireball.htm
                 Case 32, 33 '(can give +4),
                     Lst_Booty.Items.Add("Lightning bolt (6th) ") 'http://db3.d20srd.org/srd/spells/lightningBolt.htm
