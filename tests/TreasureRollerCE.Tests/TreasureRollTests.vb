@@ -163,7 +163,7 @@ Public Class TreasureRollTests
     End Sub
 
     <Fact>
-    Public Sub EveryScrollHasItsHeaderAndEveryRodAndStaffItsName()
+    Public Sub EveryScrollHasItsHeaderAndEveryRodStaffAndWandItsName()
         Using f = OpenForm()
             SetOptions(f, False, False, "Scrolls")
             Dim blocks = RollMany(f, 24, "3x", 40).SelectMany(Function(l) SplitBlocks(l)).ToList()
@@ -171,11 +171,13 @@ Public Class TreasureRollTests
             Assert.All(blocks, Sub(b) Assert.Contains(b(0), {"Arcane Scroll of:", "Divine Scroll of:"}))
             Assert.Contains(blocks, Function(b) b(0) = "Divine Scroll of:")
 
-            ' A d% roll of 101 matched no row and left a bare header, about once in 200 headers.
-            SetOptions(f, False, False, "Rods", "Staff")
+            ' A d% value that matched no row left a bare header, and a cut wand name began in lower
+            ' case or "(": every rod, staff and wand name starts with a capital letter.
+            SetOptions(f, False, False, "Rods", "Staff", "Wands")
             blocks = RollMany(f, 24, "3x", 200).SelectMany(Function(l) SplitBlocks(l)).ToList()
-            Assert.True(blocks.Count >= 1000, blocks.Count & " rods and staffs")
-            Assert.All(blocks, Sub(b) Assert.True({"Rod of ", "Staff of"}.Contains(b(0)) And b.Count >= 2, String.Join("|", b)))
+            Assert.True(blocks.Count >= 1000, blocks.Count & " rods, staffs and wands")
+            Assert.Contains(blocks, Function(b) b(0) = "Wand of ")
+            Assert.All(blocks, Sub(b) Assert.True({"Rod of ", "Staff of", "Wand of "}.Contains(b(0)) And b.Count >= 2 AndAlso Char.IsUpper(b(1)(0)), String.Join("|", b)))
         End Using
     End Sub
 
