@@ -96,7 +96,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Opens the calculator over the roller. The options and calculator menu items stay disabled
     ''' until the roller item is clicked, so the options panel can't be toggled underneath it. The
-    ''' list and OK button are always hidden here, so the calculator opens with the buttons showing.
+    ''' list and OK button are always hidden here, so the calculator opens with the buttons, boxes
+    ''' and totals showing.
     ''' </summary>
     Private Sub MenuItemExpCalc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemExpCalc.Click
         MenuItemOption.Enabled = False
@@ -115,6 +116,10 @@ Partial Public Class Form1
         Button_Exp_Calc.Visible = True
         Button_Exp_Reset.BringToFront()
         Button_Exp_Reset.Visible = True
+        ' A list left open when the roller was picked hid the boxes and totals; they are restored
+        ' as its OK button restores them, with no box to write the pick to.
+        intECLOpen = 0
+        Call Button_Exp_ECL_OK_Click(sender, e)
     End Sub
 
     ''' <summary>
@@ -401,7 +406,7 @@ Partial Public Class Form1
                 ' Only while box 1 still reads 1, the chosen level is first copied into boxes 2 to
                 ' 6, so one pick sets the whole party. This test has to run before box 1 is
                 ' overwritten below, or it would see the new value.
-                If TextBox_Exp_P1.Text = 1 Then
+                If Val(TextBox_Exp_P1.Text) = 1 Then
                     TextBox_Exp_p2.Text = ListBox_Exp_ECL.Text
                     TextBox_Exp_P3.Text = ListBox_Exp_ECL.Text
                     TextBox_Exp_P4.Text = ListBox_Exp_ECL.Text

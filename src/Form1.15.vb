@@ -31,14 +31,14 @@ Partial Public Class Form1
         If Check_Exp_P5.Checked = True Then shr_PlayerCount += 1
         If Check_Exp_P6.Checked = True Then shr_PlayerCount += 1
 
-        ' CShort throws InvalidCastException on empty or non-numeric text, and every box is read
-        ' even when its player is unchecked. Each value is used as the level column.
-        arrPlayer(1) = CShort(TextBox_Exp_P1.Text)
-        arrPlayer(2) = CShort(TextBox_Exp_p2.Text)
-        arrPlayer(3) = CShort(TextBox_Exp_P3.Text)
-        arrPlayer(4) = CShort(TextBox_Exp_P4.Text)
-        arrPlayer(5) = CShort(TextBox_Exp_P5.Text)
-        arrPlayer(6) = CShort(TextBox_Exp_P6.Text)
+        ' Every box is read, even when its player is unchecked. Val reads empty or non-numeric text
+        ' as level 0, which is worth nothing. Each value is used as the level column.
+        arrPlayer(1) = Val(TextBox_Exp_P1.Text)
+        arrPlayer(2) = Val(TextBox_Exp_p2.Text)
+        arrPlayer(3) = Val(TextBox_Exp_P3.Text)
+        arrPlayer(4) = Val(TextBox_Exp_P4.Text)
+        arrPlayer(5) = Val(TextBox_Exp_P5.Text)
+        arrPlayer(6) = Val(TextBox_Exp_P6.Text)
 
         For s = 1 To 6
             ' A pool is computed for all six players from their own level. For example, CR 3,

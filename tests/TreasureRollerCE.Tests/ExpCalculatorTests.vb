@@ -34,6 +34,19 @@ Public Class ExpCalculatorTests
             PickLevel(f, f.TextBox_Exp_P3, "9")
             PickLevel(f, f.TextBox_Exp_P1, "4")
             Assert.Equal({"4", "7", "9", "7", "7", "7"}, boxes.Select(Function(b) b.Text).ToArray())
+
+            ' Leaving for the roller with the list open, the calculator comes back with its boxes.
+            f.TextBox_Exp_p2.Focus()
+            Application.DoEvents()
+            f.MenuItemRoller.PerformClick()
+            f.MenuItemExpCalc.PerformClick()
+            Assert.False(f.ListBox_Exp_ECL.Visible)
+            Assert.True(boxes.All(Function(b) b.Visible) And f.Label_Exp_Ttl1.Visible)
+
+            ' OK with no level picked empties box 1; a later pick on it still works.
+            PickLevel(f, f.TextBox_Exp_P1, Nothing)
+            PickLevel(f, f.TextBox_Exp_P1, "5")
+            Assert.Equal("5", f.TextBox_Exp_P1.Text)
         End Using
     End Sub
 
@@ -48,6 +61,8 @@ Public Class ExpCalculatorTests
             f.Check_Exp_P1.Checked = True
             f.Check_Exp_P2.Checked = True
             f.Check_Exp_P3.Checked = True
+            ' An unticked player's empty box does not stop the calculation.
+            f.TextBox_Exp_P4.Text = ""
             f.ListBox_Exp_Kills.Items.Clear()
             f.Button_Exp_Calc.PerformClick()
 
