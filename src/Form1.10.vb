@@ -25,7 +25,7 @@ Partial Public Class Form1
                     Case 41 To 55
                         Lst_Booty.Items.Add("Frost")
                     Case 56 To 60
-                        Lst_Booty.Items.Add("Mericful")
+                        Lst_Booty.Items.Add("Merciful")
                     Case 61 To 68
                         Lst_Booty.Items.Add("Returning")
                     Case 69 To 83

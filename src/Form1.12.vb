@@ -282,7 +282,7 @@ Partial Public Class Form1
                     Case 90 To 91
                         Lst_Booty.Items.Add("Spider Climb")
                     Case 92 To 93
-                        Lst_Booty.Items.Add("Spider Climb")
+                        Lst_Booty.Items.Add("Summon Monster II")
                     Case 94 To 95
                         Lst_Booty.Items.Add("Summon Swarm")
                     Case 96
