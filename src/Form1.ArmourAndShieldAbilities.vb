@@ -1113,4 +1113,153 @@ Partial Public Class Form1
         Next
     End Sub
 
+    ''' <summary>
+    ''' Adds one major-grade shield ability to Lst_Booty for each of intTimes rolls. If intTimes is
+    ''' zero or less, the loop body never runs and nothing is added.
+    ''' </summary>
+    Private Sub doBonusShieldRollsMajor(ByVal intTimes As Integer)
+        Dim intRolled As Integer
+        Dim intLop1 As Integer
+
+        ' A roll of 100 lowers the counter inside the body, so there can be more passes than
+        ' intTimes. Each Next compares the lowered counter against intTimes again.
+        For intLop1 = 1 To intTimes
+            ' Rnd gives a value from 0 up to but not including 1, scaled here to a percentile
+            ' roll. Every table in this file rolls with this same expression.
+            intRolled = CInt(Int(Rnd() * 100 + 1))
+
+            ' The ranges below do not overlap and cover the roll in order, so each roll adds at
+            ' most one entry. If a range is changed and two ranges overlap, one roll would add two
+            ' abilities. Every shield entry ends with a comma, unlike the weapon entries.
+            If intRolled >= 1 And intRolled <= 5 Then
+                Lst_Booty.Items.Add("Arrow Catching,")
+            End If
+
+            If intRolled >= 6 And intRolled <= 8 Then
+                Lst_Booty.Items.Add("Bashing,")
+            End If
+
+            If intRolled >= 9 And intRolled <= 10 Then
+                Lst_Booty.Items.Add("Blinding,")
+            End If
+
+            If intRolled >= 11 And intRolled <= 15 Then
+                Lst_Booty.Items.Add("Light Fortification,")
+            End If
+
+            If intRolled >= 16 And intRolled <= 20 Then
+                Lst_Booty.Items.Add("Arrow Deflection,")
+            End If
+
+            If intRolled >= 21 And intRolled <= 25 Then
+                Lst_Booty.Items.Add("Animated,")
+            End If
+
+            If intRolled >= 26 And intRolled <= 28 Then
+                Lst_Booty.Items.Add("Acid Resistant,")
+            End If
+
+            If intRolled >= 29 And intRolled <= 31 Then
+                Lst_Booty.Items.Add("Cold Resistant,")
+            End If
+
+            If intRolled >= 32 And intRolled <= 34 Then
+                Lst_Booty.Items.Add("Electric Resistant,")
+            End If
+
+            If intRolled >= 35 And intRolled <= 37 Then
+                Lst_Booty.Items.Add("Fire Resistant,")
+            End If
+
+            If intRolled >= 38 And intRolled <= 40 Then
+                Lst_Booty.Items.Add("Sonic Resistant,")
+            End If
+
+            If intRolled >= 41 And intRolled <= 46 Then
+                Lst_Booty.Items.Add("Ghost Touch,")
+            End If
+
+            If intRolled >= 47 And intRolled <= 56 Then
+                Lst_Booty.Items.Add("Moderate Fortification,")
+            End If
+
+            If intRolled >= 57 And intRolled <= 58 Then
+                Lst_Booty.Items.Add("Spell Resistant(15),")
+            End If
+
+            If intRolled = 59 Then
+                Lst_Booty.Items.Add("Wild,")
+            End If
+
+            If intRolled >= 60 And intRolled <= 64 Then
+                Lst_Booty.Items.Add("Improved Acid Resistance,")
+            End If
+
+            If intRolled >= 65 And intRolled <= 69 Then
+                Lst_Booty.Items.Add("Improved Cold Resistance,")
+            End If
+
+            If intRolled >= 70 And intRolled <= 74 Then
+                Lst_Booty.Items.Add("Improved Electric Resistance,")
+            End If
+
+            If intRolled >= 75 And intRolled <= 79 Then
+                Lst_Booty.Items.Add("Improved Fire Resistance,")
+            End If
+
+            If intRolled >= 80 And intRolled <= 84 Then
+                Lst_Booty.Items.Add("Improved Sonic Resistant,")
+            End If
+
+            If intRolled >= 85 And intRolled <= 86 Then
+                Lst_Booty.Items.Add("Spell Resistant(17),")
+            End If
+
+            If intRolled = 87 Then
+                Lst_Booty.Items.Add("Undead Controlling,")
+            End If
+
+            If intRolled >= 88 And intRolled <= 91 Then
+                Lst_Booty.Items.Add("Heavy Fortification,")
+            End If
+
+            If intRolled >= 92 And intRolled <= 93 Then
+                Lst_Booty.Items.Add("Reflecting,")
+            End If
+
+            If intRolled = 94 Then
+                Lst_Booty.Items.Add("Spell Resistant(19),")
+            End If
+
+            If intRolled = 95 Then
+                Lst_Booty.Items.Add("Greater Acid Resistanct,")
+            End If
+
+            If intRolled = 96 Then
+                Lst_Booty.Items.Add("Greater Cold Resistant,")
+            End If
+
+            If intRolled = 97 Then
+                Lst_Booty.Items.Add("Greater Electric Resistanct,")
+            End If
+
+            If intRolled = 98 Then
+                Lst_Booty.Items.Add("Greater Fire Resistant,")
+            End If
+
+            If intRolled = 99 Then
+                Lst_Booty.Items.Add("Greater Sonic Resistant,")
+            End If
+
+            ' A roll of 100 means roll again and adds nothing itself. Subtracting 2 and then
+            ' letting Next add 1 leaves the counter one below where it was, so two extra passes
+            ' run. Example: intTimes = 1 and pass 1 rolls 100, so the counter goes to -1, Next
+            ' makes it 0, and passes 0 and 1 follow. A 100 on an extra pass adds two more in the
+            ' same way, so the chain continues as long as 100s keep coming.
+            If intRolled = 100 Then
+                intLop1 -= 2
+            End If
+        Next
+    End Sub
+
 End Class
