@@ -1,5 +1,3 @@
-Imports System.Math
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -139,7 +137,7 @@ Partial Public Class Form1
     ''' total label is hidden, and the list and its OK button are raised, so the list gets the
     ''' focus. The OK button then sends the pick back to box 1.
     ''' </summary>
-    Private Sub Panel_Exp_P1(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P1.GotFocus
+    Private Sub TextBox_Exp_P1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P1.GotFocus
         ' Must be set before the list is shown, because the OK button reads it to choose the
         ' target box.
         intECLOpen = 1
@@ -184,7 +182,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as box 1, but the pick goes to box 2.
     ''' </summary>
-    Private Sub Panel_Exp_P2(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_p2.GotFocus
+    Private Sub TextBox_Exp_p2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_p2.GotFocus
         intECLOpen = 2
         TextBox_Exp_P1.SendToBack()
         TextBox_Exp_P1.Visible = False
@@ -226,7 +224,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as box 1, but the pick goes to box 3.
     ''' </summary>
-    Private Sub Panel_Exp_P3(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P3.GotFocus
+    Private Sub TextBox_Exp_P3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P3.GotFocus
         intECLOpen = 3
         TextBox_Exp_P1.SendToBack()
         TextBox_Exp_P1.Visible = False
@@ -268,7 +266,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as box 1, but the pick goes to box 4.
     ''' </summary>
-    Private Sub Panel_Exp_P4(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P4.GotFocus
+    Private Sub TextBox_Exp_P4_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P4.GotFocus
         intECLOpen = 4
         TextBox_Exp_P1.SendToBack()
         TextBox_Exp_P1.Visible = False
@@ -310,7 +308,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as box 1, but the pick goes to box 5.
     ''' </summary>
-    Private Sub Panel_Exp_P5(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P5.GotFocus
+    Private Sub TextBox_Exp_P5_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P5.GotFocus
         intECLOpen = 5
         TextBox_Exp_P1.SendToBack()
         TextBox_Exp_P1.Visible = False
@@ -352,7 +350,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as box 1, but the pick goes to box 6.
     ''' </summary>
-    Private Sub Panel_Exp_P6(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P6.GotFocus
+    Private Sub TextBox_Exp_P6_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Exp_P6.GotFocus
         intECLOpen = 6
         TextBox_Exp_P1.SendToBack()
         TextBox_Exp_P1.Visible = False
