@@ -1,5 +1,4 @@
 Imports System.Math
-Imports System.DateTime
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -75,22 +74,22 @@ Partial Public Class Form1
         ' pool of 3150 shared by 3 players gives 1050. Math.Round defaults to half-to-even, and
         ' 1000 / 3 gives 333.
         For s = 1 To 6
-            If s = (1) And Check_Exp_P1.Checked = True Then
+            If s = 1 And Check_Exp_P1.Checked = True Then
                 int_ExpAdd(s) = CInt(Round(int_ExpPool(s) / shr_PlayerCount))
             End If
-            If s = (2) And Check_Exp_P2.Checked = True Then
+            If s = 2 And Check_Exp_P2.Checked = True Then
                 int_ExpAdd(s) = CInt(Round(int_ExpPool(s) / shr_PlayerCount))
             End If
-            If s = (3) And Check_Exp_P3.Checked = True Then
+            If s = 3 And Check_Exp_P3.Checked = True Then
                 int_ExpAdd(s) = CInt(Round(int_ExpPool(s) / shr_PlayerCount))
             End If
-            If s = (4) And Check_Exp_P4.Checked = True Then
+            If s = 4 And Check_Exp_P4.Checked = True Then
                 int_ExpAdd(s) = CInt(Round(int_ExpPool(s) / shr_PlayerCount))
             End If
-            If s = (5) And Check_Exp_P5.Checked = True Then
+            If s = 5 And Check_Exp_P5.Checked = True Then
                 int_ExpAdd(s) = CInt(Round(int_ExpPool(s) / shr_PlayerCount))
             End If
-            If s = (6) And Check_Exp_P6.Checked = True Then
+            If s = 6 And Check_Exp_P6.Checked = True Then
                 int_ExpAdd(s) = CInt(Round(int_ExpPool(s) / shr_PlayerCount))
             End If
         Next
@@ -161,26 +160,26 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub sub_Define_Matrix()
         Dim CR_Level As Short
-        Dim tmp_int As Short
+        Dim Player_Level As Short
 
         ' Zeroing first makes every cell not set below read 0. Ratings 11 to 20 leave their lower
         ' levels unset, so those levels earn nothing.
         For CR_Level = 1 To 20
-            For tmp_int = 1 To 20
-                arrExpValue(CR_Level, tmp_int) = 0
+            For Player_Level = 1 To 20
+                arrExpValue(CR_Level, Player_Level) = 0
             Next
         Next
 
         ' At CR 1, levels 1 to 6 share the same value.
-        For tmp_int = 1 To 6
-            arrExpValue(1, tmp_int) = 300
+        For Player_Level = 1 To 6
+            arrExpValue(1, Player_Level) = 300
         Next
         arrExpValue(1, 7) = 263
         arrExpValue(1, 8) = 200
 
         'CR 2 Array Setup
-        For tmp_int = 1 To 4
-            arrExpValue(2, tmp_int) = 600
+        For Player_Level = 1 To 4
+            arrExpValue(2, Player_Level) = 600
         Next
         arrExpValue(2, 5) = 500
         arrExpValue(2, 6) = 450
@@ -189,8 +188,8 @@ Partial Public Class Form1
         arrExpValue(2, 9) = 225
 
         'CR 3 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(3, tmp_int) = 900
+        For Player_Level = 1 To 3
+            arrExpValue(3, Player_Level) = 900
         Next
         arrExpValue(3, 4) = 800
         arrExpValue(3, 5) = 750
@@ -201,8 +200,8 @@ Partial Public Class Form1
         arrExpValue(3, 10) = 250
 
         'CR 4 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(4, tmp_int) = 1350
+        For Player_Level = 1 To 3
+            arrExpValue(4, Player_Level) = 1350
         Next
         arrExpValue(4, 4) = 1200
         arrExpValue(4, 5) = 1000
@@ -214,8 +213,8 @@ Partial Public Class Form1
         arrExpValue(4, 11) = 275
 
         'CR 5 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(5, tmp_int) = 1800
+        For Player_Level = 1 To 3
+            arrExpValue(5, Player_Level) = 1800
         Next
         arrExpValue(5, 4) = 1600
         arrExpValue(5, 5) = 1500
@@ -228,8 +227,8 @@ Partial Public Class Form1
         arrExpValue(5, 12) = 300
 
         'CR 6 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(6, tmp_int) = 2700
+        For Player_Level = 1 To 3
+            arrExpValue(6, Player_Level) = 2700
         Next
         arrExpValue(6, 4) = 2400
         arrExpValue(6, 5) = 2250
@@ -244,8 +243,8 @@ Partial Public Class Form1
 
 
         'CR 7 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(7, tmp_int) = 3600
+        For Player_Level = 1 To 3
+            arrExpValue(7, Player_Level) = 3600
         Next
         arrExpValue(7, 4) = 3200
         arrExpValue(7, 5) = 3000
@@ -262,8 +261,8 @@ Partial Public Class Form1
         arrExpValue(7, 15) = 0
 
         'CR 8 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(8, tmp_int) = 5400
+        For Player_Level = 1 To 3
+            arrExpValue(8, Player_Level) = 5400
         Next
         arrExpValue(8, 4) = 4800
         arrExpValue(8, 5) = 4500
@@ -279,8 +278,8 @@ Partial Public Class Form1
         arrExpValue(8, 15) = 375
 
         'CR 9 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(9, tmp_int) = 7200
+        For Player_Level = 1 To 3
+            arrExpValue(9, Player_Level) = 7200
         Next
         arrExpValue(9, 4) = 6400
         arrExpValue(9, 5) = 6000
@@ -297,8 +296,8 @@ Partial Public Class Form1
         arrExpValue(9, 16) = 400
 
         'CR 10 Array Setup
-        For tmp_int = 1 To 3
-            arrExpValue(10, tmp_int) = 10800
+        For Player_Level = 1 To 3
+            arrExpValue(10, Player_Level) = 10800
         Next
         arrExpValue(10, 4) = 9600
         arrExpValue(10, 5) = 9000
