@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Appends one scroll entry to Lst_Booty for the tier named by strclass: a header row, whatever
     ''' the arcane or divine sub adds, then a separator row. Any tier text other than "Minor",
-    ''' "Medium" or "Major" leaves SpellLevel and CasterLevel at 0, and the scroll is still written
+    ''' "Medium" or "Major" leaves SpellCount and SpellLevel at 0, and the scroll is still written
     ''' with those zeros.
     ''' </summary>
     Private Sub DoScrolls(ByVal strclass As String)
@@ -14,11 +14,11 @@ Partial Public Class Form1
         'RIGHT, IDEA IS THIS SUB ROLLS UP 1-100%
 
         Dim ScrollType As Integer
-        Dim CasterLevel As Integer
         Dim SpellLevel As Integer
-        ' Holds the percentile roll that the tier tables below map to CasterLevel. It is not a
+        Dim SpellCount As Integer
+        ' Holds the percentile roll that the tier tables below map to SpellLevel. It is not a
         ' level itself.
-        Dim strCasterLevel As Integer
+        Dim SpellLevelRoll As Integer
 
         ' Leaves before any Rnd() call, so a switched-off scroll consumes no random numbers and
         ' leaves the list untouched.
@@ -28,11 +28,11 @@ Partial Public Class Form1
 
         ScrollType = CInt(Int(Rnd() * 100)) + 1 'MAGIC SCROLL FIRST
 
-        ' Both percentiles are drawn before the tier is checked, and the spell level roll comes
+        ' Both percentiles are drawn before the tier is checked, and the spell count roll comes
         ' after them. Reordering these lines changes which results a given random sequence
         ' produces. Assigning a Single to an Integer rounds to nearest rather than truncating, so
         ' Int first drops the fraction: Rnd() of 0.424 gives 43.4, stored as 43.
-        strCasterLevel = Int(Rnd() * 100 + 1) 'CASTER LEVEL
+        SpellLevelRoll = Int(Rnd() * 100 + 1) 'SPELL LEVEL
 
         'RIGHT THEN, NOW WE COMPILE STRING TO ADD TO ITEM IN LISTBOX
         'BASED UPON CHART DEPENDING ON STRING CLASS GIVEN
@@ -42,21 +42,21 @@ Partial Public Class Form1
         If strclass = "Minor" Then
 
             ' The same rounding applies here. Rnd() of 0.9 gives 3.7, stored as 4, so the spell
-            ' level is a whole number from 1 upward.
-            SpellLevel = Rnd() * 3 + 1 'SPELL LEVEL
+            ' count is a whole number from 1 upward.
+            SpellCount = Rnd() * 3 + 1 'NUMBER OF SPELLS
 
             ' The bands split the roll 5% level 0, 45% level 1, 45% level 2 and 5% level 3. The
-            ' bounds must stay contiguous and cover 1 to 100, or a roll leaves CasterLevel at 0.
-            Select Case strCasterLevel
+            ' bounds must stay contiguous and cover 1 to 100, or a roll leaves SpellLevel at 0.
+            Select Case SpellLevelRoll
 
                 Case 1 To 5
-                    CasterLevel = 0
+                    SpellLevel = 0
                 Case 6 To 50
-                    CasterLevel = 1
+                    SpellLevel = 1
                 Case 51 To 95
-                    CasterLevel = 2
+                    SpellLevel = 2
                 Case 96 To 100
-                    CasterLevel = 3
+                    SpellLevel = 3
 
             End Select
 
@@ -65,19 +65,19 @@ Partial Public Class Form1
         'MEDIUM SCROLLS
 
         If strclass = "Medium" Then
-            SpellLevel = Rnd() * 4 + 1 'SPELL LEVEL
+            SpellCount = Rnd() * 4 + 1 'NUMBER OF SPELLS
             ' The medium bands split 5% level 2, 60% level 3, 30% level 4 and 5% level 5. A roll
             ' of 70 gives 4.
-            Select Case strCasterLevel
+            Select Case SpellLevelRoll
 
                 Case 1 To 5
-                    CasterLevel = 2
+                    SpellLevel = 2
                 Case 6 To 65
-                    CasterLevel = 3
+                    SpellLevel = 3
                 Case 66 To 95
-                    CasterLevel = 4
+                    SpellLevel = 4
                 Case 96 To 100
-                    CasterLevel = 5
+                    SpellLevel = 5
             End Select
 
         End If
@@ -85,23 +85,23 @@ Partial Public Class Form1
         'MAJOR SCROLLS
 
         If strclass = "Major" Then
-            SpellLevel = Rnd() * 6 + 1 'SPELL LEVEL
+            SpellCount = Rnd() * 6 + 1 'NUMBER OF SPELLS
             ' The major bands split 5% level 4, 45% level 5, 20% level 6, 15% level 7, 10% level 8
             ' and 5% level 9. A roll of 72 gives 7.
-            Select Case strCasterLevel
+            Select Case SpellLevelRoll
 
                 Case 1 To 5
-                    CasterLevel = 4
+                    SpellLevel = 4
                 Case 6 To 50
-                    CasterLevel = 5
+                    SpellLevel = 5
                 Case 51 To 70
-                    CasterLevel = 6
+                    SpellLevel = 6
                 Case 71 To 85
-                    CasterLevel = 7
+                    SpellLevel = 7
                 Case 86 To 95
-                    CasterLevel = 8
+                    SpellLevel = 8
                 Case 96 To 100
-                    CasterLevel = 9
+                    SpellLevel = 9
             End Select
 
         End If
@@ -114,11 +114,11 @@ Partial Public Class Form1
             ' under it. The divine branch keeps the same order.
             Case 1 To 70
                 Lst_Booty.Items.Add("Arcane Scroll of:")
-                DoScrollsArcane(strclass, SpellLevel, CasterLevel)
+                DoScrollsArcane(strclass, SpellCount, SpellLevel)
 
             Case 71 To 100
                 Lst_Booty.Items.Add("Divine Scroll of:")
-                DoScrollsDivine(strclass, SpellLevel, CasterLevel)
+                DoScrollsDivine(strclass, SpellCount, SpellLevel)
         End Select
 
         ' The separator is added on every call that passes the check, so consecutive booty entries
@@ -133,7 +133,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Appends one wand entry: "Wand of " on its own row, then one spell row picked from the tier's
-    ''' table, then a separator row. Unlike scrolls there is no caster level roll. Where a level
+    ''' table, then a separator row. Unlike scrolls there is no spell level roll. Where a level
     ''' matters, it is part of the spell text itself.
     ''' </summary>
     Private Sub DoWands(ByVal strclass As String)
