@@ -922,15 +922,15 @@ Partial Public Class Form1
         Loop While strResult = "special" Or (boolSpecial And strResult.StartsWith("specific"))
 
         If strResult = "specific armor" Then
-            DoSArmour(strclass)
+            DoSpecificArmour(strclass)
         ElseIf strResult = "specific shield" Then
-            DoSShield(strclass)
+            DoSpecificShield(strclass)
         ElseIf boolSpecial Then
             DoSpecialAbility(strclass, CInt(Mid(strResult, 2, 1)))
         ElseIf strResult.EndsWith("shield") Then
-            DoRShield(CInt(Mid(strResult, 2, 1)))
+            DoRandomShield(CInt(Mid(strResult, 2, 1)))
         Else
-            DoRArmour(CInt(Mid(strResult, 2, 1)))
+            DoRandomArmour(CInt(Mid(strResult, 2, 1)))
         End If
         Lst_Booty.Items.Add("-----")
     End Sub

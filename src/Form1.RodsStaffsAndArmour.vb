@@ -223,8 +223,8 @@ Partial Public Class Form1
         ' Closes the staff entry with the same separator that rods use.
         Me.Lst_Booty.Items.Add("-----")
     End Sub
-    'Subprocedure for a Ranged Shield
-    Private Sub DoRShield(ByVal intbonus As Integer)
+    'Subprocedure for a Random Shield
+    Private Sub DoRandomShield(ByVal intbonus As Integer)
         ' Picks the base shield for an enhanced shield and appends the bonus to its name. Unlike
         ' rods and staffs, this adds no header or separator.
         Dim intrshield As Integer
@@ -251,10 +251,10 @@ Partial Public Class Form1
             Me.Lst_Booty.Items.Add("Tower Shield +" & intbonus)
         End If
     End Sub
-    'Subprocedure for a Ranged Armour
-    Private Sub DoRArmour(ByVal intbonus As Integer)
-        ' Picks the base armour for an enhanced armour. Like DoRShield, it adds one line with the
-        ' bonus and no separator.
+    'Subprocedure for a Random Armour
+    Private Sub DoRandomArmour(ByVal intbonus As Integer)
+        ' Picks the base armour for an enhanced armour. Like DoRandomShield, it adds one line with
+        ' the bonus and no separator.
         Dim intrarmour As Integer
         intrarmour = Int(Rnd() * 100 + 1)
         ' Single-value rows such as 1, 2 and 43 to 60 each cover one number.
@@ -296,8 +296,8 @@ Partial Public Class Form1
             Me.Lst_Booty.Items.Add("Full Plate +" & intbonus)
         End If
     End Sub
-    'Subprocedure for Melee Shield
-    Private Sub DoSShield(ByVal strclass As String)
+    'Subprocedure for a Specific Shield
+    Private Sub DoSpecificShield(ByVal strclass As String)
         ' One roll serves all three tier tables. Each tier's If bands cover 1 to 100 without
         ' overlap, so one matching tier adds one item.
         Dim intsshield As Integer
@@ -357,11 +357,11 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    'Subprocedure for Melee Armour
-    Private Sub DoSArmour(ByVal strclass As String)
+    'Subprocedure for a Specific Armour
+    Private Sub DoSpecificArmour(ByVal strclass As String)
         Dim intsarmour As Integer
-        ' Same pattern as DoSShield: one roll, then inclusive bands per tier, with at most one
-        ' line added.
+        ' Same pattern as DoSpecificShield: one roll, then inclusive bands per tier, with at most
+        ' one line added.
         intsarmour = Int(Rnd() * 100 + 1)
         If strclass = "Minor" Then
             If intsarmour >= 1 And intsarmour <= 50 Then
@@ -435,11 +435,11 @@ Partial Public Class Form1
             ' The ability is called before the base item, so anything it lists appears above the
             ' shield line.
             DoSpecialAbilityShield(strclass, intbonus)
-            DoRShield(intbonus)
+            DoRandomShield(intbonus)
         End If
         If intspecial >= 51 And intspecial <= 100 Then
             DoSpecialAbilityArmour(strclass, intbonus)
-            DoRArmour(intbonus)
+            DoRandomArmour(intbonus)
         End If
     End Sub
 End Class
