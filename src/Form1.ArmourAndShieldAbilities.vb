@@ -1119,11 +1119,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub doBonusShieldRollsMajor(ByVal intTimes As Integer)
         Dim intRolled As Integer
-        Dim intLop1 As Integer
+        Dim intLoop As Integer
 
         ' A roll of 100 lowers the counter inside the body, so there can be more passes than
         ' intTimes. Each Next compares the lowered counter against intTimes again.
-        For intLop1 = 1 To intTimes
+        For intLoop = 1 To intTimes
             ' Rnd gives a value from 0 up to but not including 1, scaled here to a percentile
             ' roll. Every table in this file rolls with this same expression.
             intRolled = CInt(Int(Rnd() * 100 + 1))
@@ -1257,7 +1257,7 @@ Partial Public Class Form1
             ' makes it 0, and passes 0 and 1 follow. A 100 on an extra pass adds two more in the
             ' same way, so the chain continues as long as 100s keep coming.
             If intRolled = 100 Then
-                intLop1 -= 2
+                intLoop -= 2
             End If
         Next
     End Sub

@@ -192,12 +192,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DoSpecialAbilityMelee(ByVal strclass As String)
         ' Each For statement below overwrites this initial 1.
-        Dim intLop As Integer = 1
+        Dim intLoop As Integer = 1
         Dim intRolled As Integer
 
         If strclass = "Minor" Then
-            ' The loop runs once unless the roll-again case lowers intLop.
-            For intLop = 1 To 1
+            ' The loop runs once unless the roll-again case lowers intLoop.
+            For intLoop = 1 To 1
                 intRolled = CInt(Int(Rnd() * 100 + 1))
 
                 Select Case intRolled
@@ -229,17 +229,17 @@ Partial Public Class Form1
                         Lst_Booty.Items.Add("Thundering")
                     Case 96 To 99
                         Lst_Booty.Items.Add("Vicious")
-                    ' Roll again: subtracting 2 here and adding 1 at Next leaves intLop at 0, so
+                    ' Roll again: subtracting 2 here and adding 1 at Next leaves intLoop at 0, so
                     ' passes 0 and 1 run. That gives two fresh rolls on this same table, and each
                     ' of them can roll again in turn.
                     Case 100
-                        intLop -= 2
+                        intLoop -= 2
                 End Select
             Next
         End If
 
         If strclass = "Medium" Then
-            For intLop = 1 To 1
+            For intLoop = 1 To 1
                 intRolled = CInt(Int(Rnd() * 100 + 1))
 
                 Select Case intRolled
@@ -292,13 +292,13 @@ Partial Public Class Form1
                     ' At this grade, 96 to 100 means roll again, five chances in a hundred. It
                     ' works the same way as the minor case: two more rolls follow.
                     Case 96 To 100
-                        intLop -= 2
+                        intLoop -= 2
                 End Select
             Next
         End If
 
         If strclass = "Major" Then
-            For intLop = 1 To 1
+            For intLoop = 1 To 1
                 intRolled = CInt(Int(Rnd() * 100 + 1))
 
                 Select Case intRolled
@@ -353,7 +353,7 @@ Partial Public Class Form1
                     ' At this grade, 91 to 100 means roll again, so a tenth of major rolls lead to
                     ' two more rolls on this table.
                     Case 91 To 100
-                        intLop -= 2
+                        intLoop -= 2
                 End Select
             Next
         End If
