@@ -1004,7 +1004,7 @@ Partial Public Class Form1
                 Case 1 To 70
                     DoCommonMeleeWeapon(strclass, CInt(Mid(strResult, 2)))
                 Case 71 To 80
-                    DoUncommonMeleeWeapon(strclass, CInt(Mid(strResult, 2)))
+                    DoUncommonWeapon(strclass, CInt(Mid(strResult, 2)))
                 Case 81 To 100
                     DoCommonRangedWeapon(strclass, CInt(Mid(strResult, 2)))
             End Select

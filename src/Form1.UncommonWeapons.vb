@@ -5,7 +5,7 @@ Partial Public Class Form1
     ''' Rolls once and adds at most one entry to Lst_Booty, formatted as the weapon name plus "
     ''' (+bonus)"; for example, a bonus of 2 gives "Battleaxe (+2)".
     ''' </summary>
-    Private Sub DoUncommonMeleeWeapon(ByVal strclass, ByVal intbonus)
+    Private Sub DoUncommonWeapon(ByVal strclass, ByVal intbonus)
         ' Rnd returns a value in [0, 1), so the roll runs from 1 up to just under 101 before Int
         ' drops the fraction to give a whole number from 1 to 100. Each Case owns the roll values
         ' it lists, so a weapon's weight is the count of its values. Heavy Flail (five values)
