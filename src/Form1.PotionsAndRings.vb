@@ -1,10 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     ''' <summary>
     ''' Appends one potion for the hoard class: a "Potion:" header, the rolled item, then a "-----"
     ''' separator. Only the exact strings "Minor", "Medium" and "Major" select a table. Any other

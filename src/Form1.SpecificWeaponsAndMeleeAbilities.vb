@@ -1,9 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
     ''' <summary>
     ''' Rolls one specific weapon of the given grade and adds its name to Lst_Booty.
     ''' </summary>
